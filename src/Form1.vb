@@ -239,32 +239,32 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Hover effect lifts the picture 5 px, from 38 to 33. The MouseLeave handler restores the
-    ''' Designer location, so both must stay in step with Form1.Designer.vb.
+    ''' Hover effect lifts the picture 5 px, and the MouseLeave handler puts it back, wherever the
+    ''' form's scaling has placed it.
     ''' </summary>
     Private Sub Measure_PictureBox1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Measure_PictureBox1.MouseEnter
-        Me.Measure_PictureBox1.Location = New System.Drawing.Point(22, 33)
+        Me.Measure_PictureBox1.Top -= 5
     End Sub
 
     Private Sub Measure_PictureBox1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Measure_PictureBox1.MouseLeave
-        Me.Measure_PictureBox1.Location = New System.Drawing.Point(22, 38)
+        Me.Measure_PictureBox1.Top += 5
     End Sub
 
     Private Sub analysis_PictureBox2_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles analysis_PictureBox2.MouseEnter
-        Me.analysis_PictureBox2.Location = New System.Drawing.Point(109, 33)
+        Me.analysis_PictureBox2.Top -= 5
     End Sub
 
     Private Sub analysis_PictureBox2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles analysis_PictureBox2.MouseLeave
 
-        Me.analysis_PictureBox2.Location = New System.Drawing.Point(109, 38)
+        Me.analysis_PictureBox2.Top += 5
     End Sub
 
 
     Private Sub PictureBox4_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.MouseEnter
-        Me.PictureBox4.Location = New System.Drawing.Point(284, 33)
+        Me.PictureBox4.Top -= 5
     End Sub
 
     Private Sub PictureBox4_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.MouseLeave
-        Me.PictureBox4.Location = New System.Drawing.Point(284, 38)
+        Me.PictureBox4.Top += 5
     End Sub
 End Class
