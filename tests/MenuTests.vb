@@ -6,8 +6,9 @@ Public Class MenuTests
     ReadOnly folder As String = IO.Path.GetDirectoryName(GetType(menu.Form1).Assembly.Location)
     ReadOnly answered As New List(Of Form)
 
-    'Writes common.cfg (Nothing: no file) and shows a new menu window.
+    'Writes common.cfg (Nothing: no file), clears started.log and shows a new menu window.
     Private Function Open(config As String) As menu.Form1
+        IO.File.Delete(IO.Path.Combine(folder, "started.log"))
         IO.File.Delete(IO.Path.Combine(folder, "common.cfg"))
         If config IsNot Nothing Then IO.File.WriteAllText(IO.Path.Combine(folder, "common.cfg"), config)
         Dim form As New menu.Form1()
@@ -15,20 +16,50 @@ Public Class MenuTests
         Return form
     End Function
 
-    'Answers the next modal window (a message box or Form2) with the given result, and keeps it.
-    Private Sub Answer(result As DialogResult)
+    'Answers the next modal windows (message boxes or Form2) with the given results, and keeps them.
+    Private Sub Answer(ParamArray results() As DialogResult)
         Dim timer As New Timer With {.Interval = 100}
+        Dim index = 0
         AddHandler timer.Tick,
             Sub()
                 Dim shown As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                If shown.Modal Then
-                    timer.Stop()
+                If shown.Modal AndAlso Not answered.Contains(shown) Then
                     answered.Add(shown)
-                    shown.DialogResult = result
+                    shown.DialogResult = results(index)
+                    index += 1
+                    If index = results.Length Then timer.Stop()
                 End If
             End Sub
         timer.Start()
     End Sub
+
+    'Answers Yes (Japanese) to the config.exe stand-in's question, by a key sent to its window.
+    Private Shared Sub AnswerConfigYes()
+        Process.Start("xdotool", "search --sync --name ^config$ sleep 1 key --window %1 Return")
+    End Sub
+
+    'Lets the menu window run until the condition holds, 30 s at most.
+    Private Shared Sub WaitFor(condition As Func(Of Boolean))
+        Dim last = Now.AddSeconds(30)
+        Do Until condition() OrElse Now > last
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    Private Function Log() As String()
+        Dim path = IO.Path.Combine(folder, "started.log")
+        Return If(IO.File.Exists(path), IO.File.ReadAllLines(path), New String() {})
+    End Function
+
+    'Starts each way in turn, waits for the started process to end, and returns started.log.
+    Private Function Launch(started As Process, ParamArray starts() As Action) As String()
+        For Each start In starts
+            start()
+            started.WaitForExit()
+        Next
+        Return Log()
+    End Function
 
     Private Shared Sub Raise(control As Control, name As String)
         GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
@@ -59,6 +90,81 @@ Public Class MenuTests
                 Assert.Equal(New Drawing.Point(left, top), picture.Location)
             Next
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecordingStartsMeasureExe()
+        Using form = Open(Nothing)
+            Assert.Equal(Enumerable.Repeat("measure.exe", 3), Launch(form.Process1,
+                Sub() form.Button1.PerformClick(), Sub() form.記録ToolStripMenuItem.PerformClick(), Sub() Raise(form.Measure_PictureBox1, "OnClick")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnalysisStartsAnalyzerExe()
+        Using form = Open(Nothing)
+            Assert.Equal(Enumerable.Repeat("analyzer.exe", 3), Launch(form.Process2,
+                Sub() form.Button2.PerformClick(), Sub() form.解析ToolStripMenuItem.PerformClick(), Sub() Raise(form.analysis_PictureBox2, "OnClick")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SettingsStartConfigExeAndTheLabelsFollowItWhenItExits()
+        For way = 1 To 2
+            Using form = Open("language = english")
+                AnswerConfigYes()
+                If way = 1 Then form.Button3.PerformClick() Else form.表示設定ToolStripMenuItem.PerformClick()
+                WaitFor(Function() form.Label1.Text = "  記  録  ")
+                Assert.Equal("  記  録  |開始", form.Label1.Text & "|" & form.開始ToolStripMenuItem.Text)
+                Assert.Equal({"config.exe"}, Log())
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ResetDeletesCommonCfgOnYesOnly()
+        Dim config = IO.Path.Combine(folder, "common.cfg")
+        Using form = Open("language = english")
+            Answer(DialogResult.No)
+            form.Button5.PerformClick()
+            Assert.True(IO.File.Exists(config))
+            Answer(DialogResult.Yes, DialogResult.OK)
+            form.Button5.PerformClick()
+            Assert.False(IO.File.Exists(config))
+            IO.File.WriteAllText(config, "")
+            Answer(DialogResult.No)
+            form.初期化ToolStripMenuItem.PerformClick()
+            Assert.True(IO.File.Exists(config))
+            Answer(DialogResult.Yes, DialogResult.OK)
+            form.初期化ToolStripMenuItem.PerformClick()
+            Assert.False(IO.File.Exists(config))
+            Assert.Equal(6, answered.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeviceManagerStartsControlExe()
+        Using form = Open(Nothing)
+            Answer(DialogResult.OK)
+            form.Button6.PerformClick()
+            WaitFor(Function() Log().Length = 1)
+            form.デバイスマネージャを開くToolStripMenuItem.PerformClick()
+            WaitFor(Function() Log().Length = 2)
+            Assert.Equal(Enumerable.Repeat("control.exe /name Microsoft.DeviceManager", 2), Log())
+            Assert.Single(answered)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DriverInstallStartsTheInstallerOnYesOnly()
+        For Each config In {Nothing, "language = english"}
+            Using form = Open(config)
+                Answer(DialogResult.No)
+                form.SKNSMNSeriesToolStripMenuItem.PerformClick()
+                Answer(DialogResult.Yes)
+                Assert.Equal({"CDM212364_Setup.exe"}, Launch(form.Process4, Sub() form.SKNSMNSeriesToolStripMenuItem.PerformClick()))
+            End Using
+        Next
     End Sub
 
     <Fact>
