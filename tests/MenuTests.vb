@@ -65,9 +65,14 @@ Public Class MenuTests
         GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
 
+    'A label and a menu's text, which follow the language together.
+    Private Shared Function Texts(form As menu.Form1) As String
+        Return form.Label1.Text & "|" & form.開始ToolStripMenuItem.Text
+    End Function
+
     Private Function Labels(config As String) As String
         Using form = Open(config)
-            Return form.Label1.Text & "|" & form.開始ToolStripMenuItem.Text
+            Return Texts(form)
         End Using
     End Function
 
@@ -114,8 +119,8 @@ Public Class MenuTests
             Using form = Open("language = english")
                 AnswerConfigYes()
                 If way = 1 Then form.Button3.PerformClick() Else form.表示設定ToolStripMenuItem.PerformClick()
-                WaitFor(Function() form.Label1.Text = "  記  録  ")
-                Assert.Equal("  記  録  |開始", form.Label1.Text & "|" & form.開始ToolStripMenuItem.Text)
+                WaitFor(Function() Texts(form) = "  記  録  |開始")
+                Assert.Equal("  記  録  |開始", Texts(form))
                 Assert.Equal({"config.exe"}, Log())
             End Using
         Next
