@@ -166,7 +166,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub 接続方法の確認ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ドライバToolStripMenuItem.Click
+    Private Sub ドライバToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ドライバToolStripMenuItem.Click
 
     End Sub
 
