@@ -172,18 +172,15 @@ Public Class Form1
 
     Private Sub デバイスマネージャを開くToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles デバイスマネージャを開くToolStripMenuItem.Click
         Dim message As String
-        Dim ok_message As String
 
         If (Language = "J") Then
             message = "「COMとLPT」を展開し、接続ポートがCOM1～4のいずれかであることを確認してください。"
-            ok_message = "初期化しました。"
         Else
             message = "Check COM port. Must be one of COM1 to COM4."
-            ok_message = "Reset."
         End If
 
         ' MessageBox is modal, so Device Manager opens only after the user presses OK.
-        Dim result As DialogResult = MessageBox.Show(message, "check", MessageBoxButtons.OK)
+        MessageBox.Show(message, "check", MessageBoxButtons.OK)
         Diagnostics.Process.Start("control.exe", "/name Microsoft.DeviceManager")
     End Sub
 
