@@ -130,19 +130,15 @@ Public Class MenuTests
     Public Sub ResetDeletesCommonCfgOnYesOnly()
         Dim config = IO.Path.Combine(folder, "common.cfg")
         Using form = Open("language = english")
-            Answer(DialogResult.No)
-            form.Button5.PerformClick()
-            Assert.True(IO.File.Exists(config))
-            Answer(DialogResult.Yes, DialogResult.OK)
-            form.Button5.PerformClick()
-            Assert.False(IO.File.Exists(config))
-            IO.File.WriteAllText(config, "")
-            Answer(DialogResult.No)
-            form.初期化ToolStripMenuItem.PerformClick()
-            Assert.True(IO.File.Exists(config))
-            Answer(DialogResult.Yes, DialogResult.OK)
-            form.初期化ToolStripMenuItem.PerformClick()
-            Assert.False(IO.File.Exists(config))
+            For Each reset As Action In {Sub() form.Button5.PerformClick(), Sub() form.初期化ToolStripMenuItem.PerformClick()}
+                IO.File.WriteAllText(config, "")
+                Answer(DialogResult.No)
+                reset()
+                Assert.True(IO.File.Exists(config))
+                Answer(DialogResult.Yes, DialogResult.OK)
+                reset()
+                Assert.False(IO.File.Exists(config))
+            Next
             Assert.Equal(6, answered.Count)
         End Using
     End Sub
